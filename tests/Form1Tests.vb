@@ -3,12 +3,13 @@
 ''' </summary>
 <FixtureLifeCycle(LifeCycle.InstancePerTestCase)>
 Public Class Form1Tests
-    Private Const LoadBox = "ERROR CODE [ 69 ]", SaveBox = "4t4f4tggr", MainWindow = "Internet Explorer v0.069"
+    ' The captions of the boxes of Load, DocumentCompleted and the timer, and of those of GO, "<", ">" and saving.
+    Private Const LoadErrorBox = "ERROR CODE [ 69 ]", FailedBox = "4t4f4tggr", MainWindow = "Internet Explorer v0.069"
 
     Private ReadOnly Run As New ProgramRun()
 
     ' The Load box, the main window, then the two boxes of DocumentCompleted for the start page.
-    Private ReadOnly StartLog As String() = {LoadBox, MainWindow, LoadBox, SaveBox}
+    Private ReadOnly StartLog As String() = {LoadErrorBox, MainWindow, LoadErrorBox, FailedBox}
 
     <Test> Public Sub StartShowsItsBoxThenTheWindowAndLoadsGoogle()
         Run.Run(Sub()
@@ -24,7 +25,7 @@ Public Class Form1Tests
                         Dim before = Run.Log.Count, history = Run.History.Count
                         Run.Go("example.org/" & page, "http://example.org/" & page)
                         ' The page may complete while the save box is still open, so the boxes' order is not fixed.
-                        Assert.That(Run.Log.Skip(before), [Is].EquivalentTo({SaveBox, LoadBox, SaveBox}))
+                        Assert.That(Run.Log.Skip(before), [Is].EquivalentTo({FailedBox, LoadErrorBox, FailedBox}))
                         Assert.That(Run.History.Skip(history), [Is].EqualTo({"example.org/" & page, "http://example.org/" & page}))
                     Next
                 End Sub)
@@ -34,9 +35,8 @@ Public Class Form1Tests
         Run.Run(Sub()
                     Run.Go("example.org/a", "http://example.org/a")
                     Dim before = Run.Log.Count
-                    Run.Form1.Button2.PerformClick()
-                    Run.WaitUntil(Function() Run.Form1.TextBox1.Text = "http://google.com/")
-                    Assert.That(Run.Log.Skip(before), [Is].EqualTo({SaveBox, LoadBox, SaveBox}))
+                    Run.Click(Run.Form1.Button2, "http://google.com/")
+                    Assert.That(Run.Log.Skip(before), [Is].EqualTo({FailedBox, LoadErrorBox, FailedBox}))
                     Assert.That(Run.History.Last(), [Is].EqualTo("http://google.com/"))
                 End Sub)
     End Sub
@@ -44,8 +44,8 @@ Public Class Form1Tests
     <Test> Public Sub BackWithNoEarlierPageShowsOnlyItsBox()
         Run.Run(Sub()
                     Run.Form1.Button2.PerformClick()
-                    Application.DoEvents()
-                    Assert.That(Run.Log.Skip(StartLog.Length), [Is].EqualTo({SaveBox}))
+                    Application.DoEvents() ' runs the page events, had any been posted
+                    Assert.That(Run.Log.Skip(StartLog.Length), [Is].EqualTo({FailedBox}))
                     Assert.That(Run.Form1.TextBox1.Text, [Is].EqualTo("http://google.com/"))
                     Assert.That(Run.History, [Is].EqualTo({"https://google.com", "http://google.com/"}))
                 End Sub)
@@ -54,12 +54,10 @@ Public Class Form1Tests
     <Test> Public Sub ForwardShowsItsBoxThenLoadsTheLaterPage()
         Run.Run(Sub()
                     Run.Go("example.org/a", "http://example.org/a")
-                    Run.Form1.Button2.PerformClick()
-                    Run.WaitUntil(Function() Run.Form1.TextBox1.Text = "http://google.com/")
+                    Run.Click(Run.Form1.Button2, "http://google.com/")
                     Dim before = Run.Log.Count
-                    Run.Form1.Button3.PerformClick()
-                    Run.WaitUntil(Function() Run.Form1.TextBox1.Text = "http://example.org/a")
-                    Assert.That(Run.Log.Skip(before), [Is].EqualTo({SaveBox, LoadBox, SaveBox}))
+                    Run.Click(Run.Form1.Button3, "http://example.org/a")
+                    Assert.That(Run.Log.Skip(before), [Is].EqualTo({FailedBox, LoadErrorBox, FailedBox}))
                     Assert.That(Run.History.Last(), [Is].EqualTo("http://example.org/a"))
                 End Sub)
     End Sub
@@ -78,7 +76,7 @@ Public Class Form1Tests
                     Run.Form1.Timer1.Interval = 50
                     Run.WaitUntil(Function() Run.Log.Count >= StartLog.Length + 2)
                     Run.Form1.Timer1.Stop()
-                    Assert.That(Run.Log.Skip(StartLog.Length), [Is].All.EqualTo(LoadBox))
+                    Assert.That(Run.Log.Skip(StartLog.Length), [Is].All.EqualTo(LoadErrorBox))
                 End Sub)
     End Sub
 
@@ -86,7 +84,7 @@ Public Class Form1Tests
         Run.Run(Sub()
                     Run.Form1.ExitToolStripMenuItem.PerformClick()
                     Assert.That(Run.Log.Skip(StartLog.Length), [Is].EqualTo({"I guess you're stuck here now"}))
-                    Assert.That(Run.Form1.Visible And Not Run.Form1.IsDisposed)
+                    Assert.That(Run.Form1.Visible AndAlso Not Run.Form1.IsDisposed)
                 End Sub)
     End Sub
 

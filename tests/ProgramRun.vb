@@ -63,7 +63,12 @@ Friend Class ProgramRun
     ''' <summary>Types the address, clicks GO and waits until the page has completed.</summary>
     Friend Sub Go(address As String, resolved As String)
         Form1.TextBox1.Text = address
-        Form1.Button1.PerformClick()
+        Click(Form1.Button1, resolved)
+    End Sub
+
+    ''' <summary>Clicks the button and waits until the address box shows the page that it has completed.</summary>
+    Friend Sub Click(button As Button, resolved As String)
+        button.PerformClick()
         WaitUntil(Function() Form1.TextBox1.Text = resolved)
     End Sub
 
