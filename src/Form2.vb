@@ -1,5 +1,5 @@
 ''' <summary>
-''' Nothing in this class ever adds items to ListBox1, so the list always stays empty.
+''' Nothing in this class adds items to ListBox1; Form1 fills it through the default instance of this form.
 ''' </summary>
 Public Class Form2
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
